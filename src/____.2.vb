@@ -244,6 +244,7 @@ Public Class 设置窗体
         Catch ex As Exception
             shutTime = ""
             checkBC = ""
+            shutSJ = ""
             IsToday = True
         End Try
     End Sub
@@ -295,6 +296,7 @@ Public Class 设置窗体
     Private Sub 最小化ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 最小化ToolStripMenuItem.Click
         If Visible = True Then
             StrToItems()
+            Hide()
         End If
     End Sub
     Sub 创建开机自动运行()
