@@ -5,6 +5,7 @@ set -e
 cd "$(dirname "$0")/.."
 . stubs/host-env.sh
 dotnet build tests
-clock="-e LD_PRELOAD=/usr/lib/x86_64-linux-gnu/faketime/libfaketime.so.1 -e FAKETIME"
+# /usr/$LIB is where Debian puts libfaketime for this machine; its faketime command preloads it so too.
+clock="-e LD_PRELOAD=/usr/\$LIB/faketime/libfaketime.so.1 -e FAKETIME"
 xvfb-run -a dotnet test tests --no-build $clock="@2026-12-21 10:00:00" --filter "Day!=Saturday"
 xvfb-run -a dotnet test tests --no-build $clock="@2026-12-19 10:00:00" --filter "Day=Saturday"
