@@ -70,8 +70,8 @@ Public Class 设置窗体
         End If
         TextBox6.Text = Now() '把现在时间赋给上次关闭时间
         shutSJ = TextBox6.Text
-        writeReg() '把设置值写入注册表
         CheckToStr()
+        writeReg() '把设置值写入注册表
     End Sub
     '从注册表读取设置
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -259,6 +259,7 @@ Public Class 设置窗体
         key.SetValue("gjsj", shutSJ)
         key.SetValue("day", CStr(Today()))
         key.SetValue("autoHide", autoHide)
+        key.Close()
     End Sub
     '加密
     Private Sub meMiMa()
@@ -272,6 +273,8 @@ Public Class 设置窗体
         autoCheck.Enabled = False
         HideCheck.Enabled = False
         Button3.Enabled = False
+        Button7.Enabled = False
+        ListBox2.Visible = False
         delayTime.Enabled = False
         PlayNum.Enabled = False
         RestNum.Enabled = False
@@ -305,6 +308,7 @@ Public Class 设置窗体
         reg = Microsoft.Win32.Registry.LocalMachine
         key = reg.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run") '自动创建
         key.SetValue("定时自动关机", Application.ExecutablePath)  '设置开机自动运行
+        key.Close()
     End Sub
     Sub 删除开机自动运行()
         Dim reg As Microsoft.Win32.RegistryKey
@@ -312,6 +316,7 @@ Public Class 设置窗体
         reg = Microsoft.Win32.Registry.LocalMachine
         key = reg.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True) '打开目录
         key.DeleteValue("定时自动关机", False) '删除关值
+        key.Close()
     End Sub
     '周一至周五不能开机
     Private Sub 周一至周五不能开机()
@@ -354,16 +359,19 @@ Public Class 设置窗体
     Dim shellText As String
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Static dt As Date = Now
+        Static elapsed As Stopwatch = Stopwatch.StartNew() '不随系统时间改变，定时器停下时也在走
         updataMsg()
 
+        dt = dt.Add(elapsed.Elapsed)
+        elapsed.Restart()
         If SysTime Then
-            If Now <> dt Then
+            If Abs((Now - dt).TotalSeconds) >= 1 Then
                 Today = dt
                 TimeOfDay = dt
             End If
         End If
 
-        dt = dt.AddSeconds(1)
+        dt = Now
 
         If shutTime = "" Then
             Exit Sub
@@ -373,7 +381,7 @@ Public Class 设置窗体
             Dim timeList() As String
             Dim t As Boolean = False
             For i = 0 To shutTimes.Length - 1
-                timeList = shutTimes(i).Split(","c, ":"c)
+                timeList = shutTimes(i).Split(New Char() {","c, ":"c}, 5) '动作是第五项，其中的逗号不再分开
                 If IsTimeOut(timeList) Then '判断是否时间到
                     t = True
                     action = timeList(4) '获得动作
@@ -417,6 +425,8 @@ Public Class 设置窗体
             Shell(shellText, AppWinStyle.Hide)
             Label7.Text = "正在" & action
             取消窗体.Label1.Text = "正在" & action
+            Timer2.Stop()
+            Timer1.Start()
         Else
             取消窗体.Label1.Text = "离" & action & "还有" & lastTime & "秒"
             Label7.Text = "离" & action & "还有" & lastTime & "秒"
@@ -480,6 +490,7 @@ Public Class 设置窗体
                 autoCheck.Enabled = True
                 HideCheck.Enabled = True
                 Button3.Enabled = True
+                Button7.Enabled = True
                 delayTime.Enabled = True
                 PlayNum.Enabled = True
                 RestNum.Enabled = True
@@ -503,8 +514,8 @@ Public Class 设置窗体
             ListBox2.Items(9) = TextBox3.Text
             '修改密码成功后，把密码还原到文本框，避免要修改设置时多输入一次密码
             TextBox2.Text = TextBox3.Text
-            writeReg()
             CheckToStr()
+            writeReg()
             MsgBox("密码修改成功！请记住密码。", MsgBoxStyle.SystemModal)
         Else
             MsgBox("输入密码不一致或非数字，只能输入数字！", MsgBoxStyle.SystemModal)
@@ -518,8 +529,8 @@ Public Class 设置窗体
             Timer1.Start()
             TextBox6.Text = Now()
             shutSJ = TextBox6.Text
-            writeReg()
             CheckToStr()
+            writeReg()
             Dispose()
         Else
             MsgBox("输入密码，才能退出！", MsgBoxStyle.SystemModal)
@@ -664,6 +675,7 @@ Public Class 设置窗体
         reg = Microsoft.Win32.Registry.CurrentUser
         key = reg.CreateSubKey("software\microsoft\windows\currentversion\policies\system") '自动创建
         key.SetValue("disableregistrytools", 1)
+        key.Close()
     End Sub
     Private Sub 取消禁止修改注册表()
         Dim reg As Microsoft.Win32.RegistryKey
@@ -671,6 +683,7 @@ Public Class 设置窗体
         reg = Microsoft.Win32.Registry.CurrentUser
         key = reg.CreateSubKey("software\microsoft\windows\currentversion\policies\system") '自动创建
         key.SetValue("disableregistrytools", 0)
+        key.Close()
     End Sub
     '禁止使用任务管理器
     Private Sub 禁止使用任务管理器()
@@ -679,6 +692,7 @@ Public Class 设置窗体
         reg = Microsoft.Win32.Registry.CurrentUser
         key = reg.CreateSubKey("software\microsoft\windows\currentversion\policies\system")
         key.SetValue("DisableTaskMgr", 1)
+        key.Close()
     End Sub
     Private Sub 取消禁止使用任务管理器()
         Dim reg As Microsoft.Win32.RegistryKey
@@ -686,6 +700,7 @@ Public Class 设置窗体
         reg = Microsoft.Win32.Registry.CurrentUser
         key = reg.CreateSubKey("software\microsoft\windows\currentversion\policies\system")
         key.SetValue("DisableTaskMgr", 0)
+        key.Close()
     End Sub
     '双击任务栏托盘图标上窗体
     Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
@@ -698,8 +713,8 @@ Public Class 设置窗体
             Timer1.Start()
             TextBox6.Text = Now()
             shutSJ = TextBox6.Text
-            writeReg()
             CheckToStr()
+            writeReg()
             Dispose()
         Else
             Show()

@@ -17,6 +17,7 @@ Public Class ScheduleTests
                 Tick(f.Timer2, 2)
                 Assert.Equal("正在" & action, Countdown.Label1.Text)
                 Assert.Equal({command}, Requests(1))
+                Assert.True(f.Timer1.Enabled And Not f.Timer2.Enabled) ' done once; the schedule goes on
             End Sub)
     End Sub
 

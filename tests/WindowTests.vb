@@ -47,28 +47,40 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Sub ForgottenPasswordShowsTheListAndTheAuthorsLinkOpens()
+    Sub ForgottenPasswordShowsTheListOnlyWhenUnlockedAndTheAuthorsLinkOpens()
         Run(Sub()
                 Dim f As 设置窗体 = Start()
+                Assert.Null(Answer(AddressOf f.Button7.PerformClick))
+                Assert.False(f.ListBox2.Visible)
+                Unlock(f)
                 Assert.Equal("你设置的密码在界面刚出现的列表中！", Answer(AddressOf f.Button7.PerformClick))
                 Assert.True(f.ListBox2.Visible)
+                f.canelButton.PerformClick()
+                Assert.False(f.ListBox2.Visible)
                 Raise(f.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
                 Assert.Equal({"open http://author.example/profile"}, Requests(1))
             End Sub)
     End Sub
 
     <Fact>
-    Sub ConfirmedClockLockSetsTheClockBackToItsOwnCount()
+    Sub ConfirmedClockLockSetsOnlyAChangedClockBack()
         Run(Sub()
                 Seed(SettingsTests.Quiet)
                 Dim f As 设置窗体 = Start()
                 Unlock(f)
                 f.SysTimeCheck.Checked = True
                 f.Button4.PerformClick()
-                Tick(f.Timer1, 2)
-                Dim asked As String() = Requests(4)
-                Assert.Equal("date " & Today.ToString("yyyy-MM-dd"), asked(0))
-                Assert.Equal(1, DateDiff("s", CDate(Mid(asked(1), 6)), CDate(Mid(asked(3), 6))))
+                Tick(f.Timer1)
+                f.Timer1.Stop() ' as while a countdown runs
+                Threading.Thread.Sleep(If(Now.Millisecond > 500, 3100, 2500))
+                f.Timer1.Start()
+                Tick(f.Timer1)
+                Assert.Empty(Requests(0))
+                ' The clock put on an hour since the last tick: the lock's own time lies an hour back.
+                Dim before As Date = Now.AddHours(-1)
+                GetType(设置窗体).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(x) x.Name.EndsWith("$dt")).SetValue(f, before)
+                Tick(f.Timer1)
+                Assert.Equal({"date " & Format(before, "yyyy-MM-dd"), "time " & Format(before, "HH:mm:ss")}, Requests(2))
             End Sub)
     End Sub
 End Class
