@@ -24,7 +24,7 @@ Public Class 设置窗体
     ByVal lpParameters As String, ByVal lpDirectory As String, _
     ByVal nShowCmd As Long) As Long
     '将设置写入注册表
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub 设置窗体_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         e.Cancel = True '捕获窗体关闭时间
         delayTime.Value = ListBox2.Items(10)
         PlayNum.Value = ListBox2.Items(7)
@@ -74,7 +74,7 @@ Public Class 设置窗体
         writeReg() '把设置值写入注册表
     End Sub
     '从注册表读取设置
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub 设置窗体_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ComboBox1.SelectedIndex = 2
         ComboBox2.SelectedIndex = 4
         Timer1.Start()
