@@ -376,7 +376,7 @@ Public Class 设置窗体
         If shutTime = "" Then
             Exit Sub
         Else
-            Dim i As Integer, j As Integer
+            Dim i As Integer
             Dim shutTimes() As String = shutTime.Split(";")
             Dim timeList() As String
             Dim t As Boolean = False
