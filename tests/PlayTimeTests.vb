@@ -1,4 +1,4 @@
-' Jobs 7 to 9: weekday and weekend play time, and the countdown dialog. The weekday tests run on
+' Weekday and weekend play time, and the countdown dialog. The weekday tests run on
 ' the test run's Monday, those marked Day=Saturday on its Saturday (tests/run.sh).
 Public Class PlayTimeTests
     Const WeekdayCheck As String = "1;0;1;0;1;1;0;45;30;123;3;1;15"

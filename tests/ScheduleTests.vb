@@ -1,4 +1,4 @@
-' Job 6: a scheduled task fires when its time comes.
+' A scheduled task fires when its time comes.
 Public Class ScheduleTests
     <Theory>
     <InlineData("关闭计算机", "shutdown -s -f -t 0")>

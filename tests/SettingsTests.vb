@@ -1,4 +1,4 @@
-' Jobs 2 to 5: unlocking, editing the schedule, saving the settings, changing the password.
+' Unlocking, editing the schedule, saving the settings, changing the password.
 Public Class SettingsTests
     Friend Const Quiet As String = "0;0;1;0;1;1;0;45;30;123;2;1;15"
 

@@ -1,4 +1,4 @@
-' Job 1: the main form starts with the defaults or with what the registry holds.
+' The main form starts with the defaults or with what the registry holds.
 Public Class StartTests
     <Fact>
     Sub MainFormLoadsTheDefaultsAndShowsItsResources()

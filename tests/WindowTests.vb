@@ -1,4 +1,4 @@
-' Jobs 10 to 13: the tray menu, exit, the forgotten password and the author's link, the clock lock.
+' The tray menu, exit, the forgotten password and the author's link, the clock lock.
 Public Class WindowTests
     <Fact>
     Sub TrayMenuActsAtOnceAndShowsOrHidesTheWindow()
